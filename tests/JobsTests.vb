@@ -97,7 +97,6 @@ Public Class JobsTests
     <Fact>
     Public Sub UnreadablePictureGivesTheErrorTitleAndClearsThePath()
         Start("")
-        Directory.CreateDirectory(LogDir)
         Dim p As String = Path.Combine(LogDir, "not.png")
         File.WriteAllText(p, "no picture")
         F.f_jimaku.TextBox_imgOpen.Text = p
