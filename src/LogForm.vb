@@ -80,8 +80,8 @@ Partial Public Class LogForm
                 ' after the last marker is never read.
                 txt = txt.Replace(vbCrLf, "")
                 Dim b() As String = Split(txt, "<end>")
-                ' j is the index of the last added list item and rises only when an address is
-                ' appended.
+                ' j counts the appended addresses and is passed as the image index, which this list
+                ' does not use; each post's text goes to the row just added.
                 j = -1
                 For i = 0 To b.Length - 2
                     Try
@@ -100,7 +100,7 @@ Partial Public Class LogForm
                                 End If
                             Next
                             ListView_log.Items.Add(CStr(i + 1), j)
-                            ListView_log.Items(j).SubItems.Add(b(i))
+                            ListView_log.Items(ListView_log.Items.Count - 1).SubItems.AddRange(New String() {b(i), ""})
                         End If
                         ' A post holding both an http and an mms address is listed twice.
                         If InStr(b(i), "mms") <> 0 Then
@@ -118,7 +118,7 @@ Partial Public Class LogForm
                                 End If
                             Next
                             ListView_log.Items.Add(CStr(i + 1), j)
-                            ListView_log.Items(j).SubItems.Add(b(i))
+                            ListView_log.Items(ListView_log.Items.Count - 1).SubItems.AddRange(New String() {b(i), ""})
                         End If
                     Catch ex As Exception
 
@@ -194,7 +194,7 @@ Partial Public Class LogForm
         ReRead = ReRead.Replace("&N", lvs.SubItems(0).Text)      'レス番調整'
         ReRead = ReRead.Replace("&R", CStr(MForm.PubRemainRes))
         MForm.PubRemainRes -= 1
-        ' The selected item must have a third column; any text there marks an image.
+        ' Any text in the third column marks an image; the mirror list leaves it empty.
         If lvs.SubItems(2).Text <> "" Then ReRead &= MForm.TextBox_ImgRead.Text  '画像存在アリ'
         ReRead &= DoText                                                         '本文'
         If CInt(MForm.Textbox_ResLesBit.Text) > 0 Then

@@ -56,6 +56,7 @@ Partial Public Class jimaku
             ChangeBackColor()                   ' 透過する場合
 
             f_NoVisFm.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            If f_NoVisFm.BackgroundImage IsNot Nothing Then f_NoVisFm.BackgroundImage.Dispose()
             f_NoVisFm.BackgroundImage = Nothing
             f_NoVisFm.Refresh()
 
@@ -76,9 +77,10 @@ Partial Public Class jimaku
             bmp_From.MakeTransparent(f_NoVisFm.BackColor)
 
             With f_NoVisFm
+                g.Dispose()
                 g = Graphics.FromImage(.BackgroundImage)
                 .Font = New Font(FontSet.Name, FontSet.Size)
-                path.AddString(textbox_jimaku.Text, New System.Drawing.FontFamily(FontSet.Name), CInt(FontSet.Style), FontSet.Size, New Point(0, 0), StringFormat.GenericDefault)
+                path.AddString(textbox_jimaku.Text, FontSet.FontFamily, CInt(FontSet.Style), FontSet.Size, New Point(0, 0), StringFormat.GenericDefault)
 
                 g.FillPath(brush, path)
 
@@ -90,9 +92,11 @@ Partial Public Class jimaku
             End With
             pen.Dispose()
             brush.Dispose()
+            path.Dispose()
             g.Dispose()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -194,12 +198,14 @@ Partial Public Class jimaku
         Dim brush As Brush = New SolidBrush(ColorBox_mojiiro.BackColor)
 
         Dim bmp_From As New Bitmap(PictureBox1.Width, PictureBox1.Height)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = bmp_From
         With PictureBox1
 
+            g.Dispose()
             g = Graphics.FromImage(.Image)
             .Font = New Font(FontSet.Name, FontSet.Size)
-            path.AddString("A", New System.Drawing.FontFamily(FontSet.Name), CInt(FontSet.Style), FontSet.Size, New Point(0, 0), StringFormat.GenericDefault)
+            path.AddString("A", FontSet.FontFamily, CInt(FontSet.Style), FontSet.Size, New Point(0, 0), StringFormat.GenericDefault)
 
             g.FillPath(brush, path)
 
@@ -210,6 +216,7 @@ Partial Public Class jimaku
         End With
         pen.Dispose()
         brush.Dispose()
+        path.Dispose()
         g.Dispose()
 
     End Sub
@@ -234,7 +241,7 @@ Partial Public Class jimaku
 
             Dim gpath As New System.Drawing.Drawing2D.GraphicsPath()
             ' 文字列を追加する。
-            gpath.AddString("A", New FontFamily(FontSet.Name), CInt(FontSet.Style), FontSet.Size, New Point(0, 0), StringFormat.GenericDefault)
+            gpath.AddString("A", FontSet.FontFamily, CInt(FontSet.Style), FontSet.Size, New Point(0, 0), StringFormat.GenericDefault)
             ' アウトラインを描画する。
 
             Dim mypen As New Pen(ColorBox_fuchi.BackColor, CType(TextBox_fuchi.Text, Integer))
@@ -247,6 +254,7 @@ Partial Public Class jimaku
             ' 使用したオブジェクトを開放する。
             mypen.Dispose()
             mybrush.Dispose()
+            gpath.Dispose()
 
             e.Graphics.SmoothingMode = sm
             e.Graphics.CompositingQuality = cq

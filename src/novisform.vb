@@ -81,6 +81,7 @@ Partial Public Class NoVisFmImg
             ' Stretched to imgRsizeW by imgRsizeH from the top-left corner.
             g.DrawImage(bmp, 0, 0, Me.JForm.imgRsizeW, Me.JForm.imgRsizeH)
             g.Dispose()
+            bmp.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -144,7 +145,7 @@ Partial Public Class NoVisFm
             ' The caption becomes an outline path at the client origin, in the main window's font
             ' family, style and size.
             graphicsPath1.AddString(Me.JForm.textbox_jimaku.Text, _
-                            New FontFamily(Me.JForm.FontSet.Name), _
+                            Me.JForm.FontSet.FontFamily, _
                             Me.JForm.FontSet.Style, _
                             Me.JForm.FontSet.Size, _
                             New Point(0, 0), _
@@ -167,6 +168,7 @@ Partial Public Class NoVisFm
             penSet.Dispose()
             'SolidBrushオブジェクトを破棄する
             brushSet.Dispose()
+            graphicsPath1.Dispose()
 
         Catch ex As Exception
 

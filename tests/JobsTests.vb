@@ -60,6 +60,8 @@ Public Class JobsTests
         Start("鏡 http://a.test:8080/live です<end>" & vbCrLf & "なし<end>" & vbCrLf & "mms://m.test:1755<end>" & vbCrLf)
         F.f_LogForm.Button_mirror.PerformClick()
         Assert.Equal("http://a.test:8080/" & vbCrLf & "mms://m.test:1755/" & vbCrLf, Overlay(Of TwF.Mirrors)().TextBox_mirrors.Text)
+        ReadPost(1)
+        Assert.Equal("レス1、鏡 http://a.test:8080/live です" & vbCrLf & "。" & NL, ReadTxt())
     End Sub
 
     <Fact>
