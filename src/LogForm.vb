@@ -18,7 +18,7 @@ Partial Public Class LogForm
     ''' Closing is cancelled and the form only hidden, so the same instance and its list survive to
     ''' be shown again.
     ''' </summary>
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub LogForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         e.Cancel = True
         Me.Visible = False
     End Sub
@@ -137,7 +137,7 @@ Partial Public Class LogForm
         RepeatEx(0, 0)
     End Sub
 
-    Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_log.DoubleClick
+    Private Sub ListView_log_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_log.DoubleClick
         RepeatEx(0, 0)
     End Sub
 

@@ -26,12 +26,12 @@ Partial Public Class jimaku
     ''' Closing only hides the window. The form, its settings and both overlay windows live on for
     ''' the next time it opens.
     ''' </summary>
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub jimaku_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         e.Cancel = True
         Visible = False
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_hyouji.Click
+    Private Sub Button_hyouji_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_hyouji.Click
         ShowJimaku()
     End Sub
     Private Sub Button_hihyouji_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_hihyouji.Click
@@ -146,12 +146,12 @@ Partial Public Class jimaku
         dlg.Dispose()
     End Sub
 
-    Private Sub ColorBox_mojiiro_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorBox_mojiiro.Click
+    Private Sub ColorBox_mojiiro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorBox_mojiiro.Click
         ColorDir(1)
         sample()
     End Sub
 
-    Private Sub ColorBox_fuchi_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorBox_fuchi.Click
+    Private Sub ColorBox_fuchi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorBox_fuchi.Click
         ColorDir(2)
         sample()
     End Sub
@@ -221,7 +221,7 @@ Partial Public Class jimaku
 
     End Sub
 
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
+    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
         Try
 
             ' Saves the smoothing and compositing modes so they can be restored at the end,
@@ -278,7 +278,7 @@ Partial Public Class jimaku
         End If
     End Sub
 
-    Private Sub TextBox_fuchi_Tkeypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_fuchi.KeyPress
+    Private Sub TextBox_fuchi_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_fuchi.KeyPress
         If (e.KeyChar < "0"c Or "9"c < e.KeyChar) And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
@@ -345,7 +345,7 @@ Partial Public Class jimaku
         If TextBox_BackTime.Text = "" Then TextBox_BackTime.Text = "0"
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_imgOpen.Click
+    Private Sub Button_imgOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_imgOpen.Click
         Dim ofd As New OpenFileDialog()
 
         'はじめのカレントディレクトリを指定する

@@ -26,13 +26,13 @@ Partial Public Class NoVisFmImg
     Public Sub New(ByVal fr As jimaku)
         MyBase.New()
 
-        JForm = fr  ' Form1における自分の参照を記録しておく
+        JForm = fr  ' 字幕フォームの参照を記録しておく
         '
         ' この呼び出しは Windows フォーム デザイナで必要です。
         '
         InitializeComponent()
     End Sub
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As _
+    Private Sub NoVisFmImg_MouseDown(ByVal sender As Object, ByVal e As _
         System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         '--------------------------------------------------------------------
         'フォーム上でマウスのボタンが押されたときの処理．
@@ -44,7 +44,7 @@ Partial Public Class NoVisFmImg
 
         End If
     End Sub
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As _
+    Private Sub NoVisFmImg_MouseMove(ByVal sender As Object, ByVal e As _
         System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         '--------------------------------------------------------------------
         'フォーム上でマウスが移動したときの処理．
@@ -66,7 +66,7 @@ Partial Public Class NoVisFmImg
             JForm.TextBox_imgTop.Text = CStr(Me.Top)
         End If
     End Sub
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub NoVisFmImg_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         '画像の描画
         Try
             ' The image is reloaded from the path in the main window on every paint. Any failure,
@@ -86,10 +86,7 @@ Partial Public Class NoVisFmImg
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Despite the name, this runs on double-click and hides the overlay.
-    ''' </summary>
-    Private Sub NoVisFmImg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
+    Private Sub NoVisFmImg_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
         Me.Visible = False
     End Sub
 End Class
@@ -116,13 +113,13 @@ Partial Public Class NoVisFm
         'コンストラクター
         MyBase.New()
 
-        JForm = fr  ' Form1における自分の参照を記録しておく
+        JForm = fr  ' 字幕フォームの参照を記録しておく
         '
         ' この呼び出しは Windows フォーム デザイナで必要です。
         '
         InitializeComponent()
     End Sub
-    Private Sub Form1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub NoVisFm_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         '
         'フォーム上に描かれたときの処理．
         '字幕の文字列を縁取り付きで描画する
@@ -176,7 +173,7 @@ Partial Public Class NoVisFm
 
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As _
+    Private Sub NoVisFm_MouseDown(ByVal sender As Object, ByVal e As _
             System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         '--------------------------------------------------------------------
         'フォーム上でマウスのボタンが押されたときの処理．
@@ -188,7 +185,7 @@ Partial Public Class NoVisFm
 
         End If
     End Sub
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As _
+    Private Sub NoVisFm_MouseMove(ByVal sender As Object, ByVal e As _
            System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         '--------------------------------------------------------------------
         'フォーム上でマウスが移動したときの処理．
@@ -209,10 +206,7 @@ Partial Public Class NoVisFm
         End If
     End Sub
 
-    ''' <summary>
-    ''' Runs on double-click despite its name and hides the caption overlay.
-    ''' </summary>
-    Private Sub NoVisFm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
+    Private Sub NoVisFm_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
         Me.Visible = False
 
     End Sub
