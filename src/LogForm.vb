@@ -58,8 +58,7 @@ Partial Public Class LogForm
                 Dim sr As New System.IO.StreamReader(DirLog & "\" & AllText, System.Text.Encoding.GetEncoding(932))
                 Dim txt As String = sr.ReadToEnd
                 Dim para1 As String = ""
-                Dim para2 As String = ""
-                Dim i, j, l, m As Integer
+                Dim i, j, m As Integer
                 Dim c As String
                 ListView_log.Clear()
                 ListView_log.View = View.Details
@@ -153,11 +152,9 @@ Partial Public Class LogForm
     ''' </summary>
     Public Sub RepeatEx(ByVal Flag As Integer, ByRef ReadTimeFlag As Integer)
         If ListView_log.SelectedItems.Count = 0 Then Exit Sub
-        Dim lvs As New ListViewItem() '1レコード
-        lvs = ListView_log.SelectedItems.Item(0)
-        Dim i, ImgDot, JimakuDot As Integer
+        Dim lvs As ListViewItem = ListView_log.SelectedItems.Item(0) '1レコード
+        Dim i, JimakuDot As Integer
         Dim DoText, ReRead, ReadTime As String
-        ImgDot = 0
         DoText = ""                       '本文のリセット
         ReRead = ""                       '読み上げ変数のリセット
         If ReadTimeFlag = 0 Then

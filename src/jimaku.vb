@@ -234,7 +234,6 @@ Partial Public Class jimaku
             e.Graphics.CompositingQuality = _
                 CompositingQuality.HighQuality
 
-            Dim sampletxt As String = "MForm.sampletxt"
             ' FontFamily:使用するフォント名。
             ' FontStyle:フォントスタイル。
             ' GraphicsPath:文字列の描画情報。

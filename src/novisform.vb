@@ -72,9 +72,7 @@ Partial Public Class NoVisFmImg
             ' The image is reloaded from the path in the main window on every paint. Any failure,
             ' such as a missing file, is swallowed and leaves the window blank.
             Dim bmp As New Bitmap(JForm.TextBox_imgOpen.Text)
-            Dim graphSmooth As SmoothingMode = e.Graphics.SmoothingMode
             e.Graphics.SmoothingMode = SmoothingMode.HighQuality
-            Dim graphComp As CompositingQuality = e.Graphics.CompositingQuality
             e.Graphics.CompositingQuality = CompositingQuality.HighQuality
             Dim g As Graphics = Me.CreateGraphics()
             g.InterpolationMode = InterpolationMode.HighQualityBicubic
@@ -128,14 +126,9 @@ Partial Public Class NoVisFm
             Dim penSet As System.Drawing.Pen        '縁取り
             Dim brushSet As System.Drawing.Brush    '色
             Dim graphicsPath1 As GraphicsPath       '文字列のアウトライン
-            '前のsmoothingmodeとqualityを持っておく
-            Dim graphSmooth As SmoothingMode = e.Graphics.SmoothingMode
             e.Graphics.SmoothingMode = SmoothingMode.HighQuality
-            Dim graphComp As CompositingQuality = e.Graphics.CompositingQuality
             e.Graphics.CompositingQuality = CompositingQuality.HighQuality
 
-
-            Dim drawFont As String = Me.JForm.sample_text 'コントロール上にサンプルに入った時の表示文字
 
             '文字列のアウトラインを求める
             graphicsPath1 = New GraphicsPath
