@@ -98,8 +98,7 @@ Partial Public Class LogForm
                                     j += 1
                                 End If
                             Next
-                            ListView_log.Items.Add(CStr(i + 1), j)
-                            ListView_log.Items(ListView_log.Items.Count - 1).SubItems.AddRange(New String() {b(i), ""})
+                            ListView_log.Items.Add(CStr(i + 1), j).SubItems.AddRange(New String() {b(i), ""})
                         End If
                         ' A post holding both an http and an mms address is listed twice.
                         If InStr(b(i), "mms") <> 0 Then
@@ -116,8 +115,7 @@ Partial Public Class LogForm
                                     j += 1
                                 End If
                             Next
-                            ListView_log.Items.Add(CStr(i + 1), j)
-                            ListView_log.Items(ListView_log.Items.Count - 1).SubItems.AddRange(New String() {b(i), ""})
+                            ListView_log.Items.Add(CStr(i + 1), j).SubItems.AddRange(New String() {b(i), ""})
                         End If
                     Catch ex As Exception
 
